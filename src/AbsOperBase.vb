@@ -2,7 +2,7 @@ Public MustInherit Class AbsOperBase
 
     Public Function removeAbs(ByVal insideAbs As ComplexPolyStr, ByVal beforeabs As String, ByVal afterabs As String) As StepHolder
         Dim tempA As String, tempD As String
-        Dim temp As String
+        Dim explanation As String
         Dim bigstep As New StepHolder(Nothing)
         ' Only a single constant term qualifies; other input returns the holder with no step
         ' added.
@@ -12,13 +12,13 @@ Public MustInherit Class AbsOperBase
             bigstep.endPoly = afterabs
             tempd = "The_Real_Number_System.htm#Absolute_Value"
             tempa = "+" & l1.absNoSign
-            temp = "The absolute value of #" & l1.str & "# is #" & tempa & "#, so the absolute value symbols can be removed."
+            explanation = "The absolute value of #" & l1.str & "# is #" & tempa & "#, so the absolute value symbols can be removed."
             ' Bare value only when at most a plus sign precedes and nothing follows; otherwise
             ' parentheses keep it apart from surrounding text.
             If (beforeabs = "" Or beforeabs = "+") And afterabs = "" Then
-                bigstep.add(tempa, temp, 1, insideAbs.str, tempd, False, False, False)
+                bigstep.add(tempa, explanation, 1, insideAbs.str, tempd, False, False, False)
             Else
-                bigstep.add("(" & tempa & ")", temp, 1, insideAbs.str, tempd, False, False, False)
+                bigstep.add("(" & tempa & ")", explanation, 1, insideAbs.str, tempd, False, False, False)
             End If
 
             bigstep.setTutorialLastStep(2, tempd)
